@@ -1,0 +1,51 @@
+' Tests of frmStates as the program opens it. The stand-in licence is shared state: each test sets
+' it by its own assignment and puts it back; message boxes are closed by the test and counted.
+<Collection("frmStates")>
+Public Class frmStatesTests
+
+   Private WithEvents m_oCloser As New Timer With {.Interval = 50}
+   Private m_nMessages As Integer
+
+   Private Sub RunDialog(ByVal eAppEdition As EAppEdition, ByVal eLicenseMode As ELicenseMode, ByVal oTest As Action(Of frmStates))
+      m_oLicense.m_eAppEdition = eAppEdition
+      m_oLicense.m_eLicenseMode = eLicenseMode
+      m_nMessages = 0
+      Dim oForm As New frmStates
+      Try
+         m_oCloser.Start()
+         oForm.Show()
+         Application.DoEvents()
+         oTest(oForm)
+      Finally
+         m_oCloser.Stop()
+         oForm.Dispose()
+         m_oLicense = New CLicense
+      End Try
+   End Sub
+
+   Private Sub m_oCloser_Tick(ByVal eventSender As Object, ByVal eventArgs As EventArgs) Handles m_oCloser.Tick
+      For Each oOpen As Form In Application.OpenForms.OfType(Of Form)().ToArray()
+         If Not TypeOf oOpen Is frmStates AndAlso oOpen.Visible Then
+            oOpen.Close()
+            m_nMessages += 1
+         End If
+      Next
+   End Sub
+
+   <Fact>
+   Public Sub OpensWithInputsDisabledInDemoMode()
+      RunDialog(EAppEdition.eBasic, ELicenseMode.eDemoMode, _
+         Sub(oForm)
+            Assert.Equal(50, oForm.chklstStates.Items.Count)
+            Assert.Equal("Alabama", oForm.chklstStates.Items(0))
+            Assert.Equal("Wyoming", oForm.chklstStates.Items(49))
+            Assert.Equal(Color.Blue, oForm.lblHelpMsg.ForeColor)
+            Assert.StartsWith("Note:", oForm.lblHelpMsg.Text)
+            Assert.False(oForm.txtKeywords.Enabled Or oForm.chklstStates.Enabled Or oForm.cmdAdd.Enabled _
+               Or oForm.cmdSelectAll.Enabled Or oForm.cmdUnselectAll.Enabled)
+            Assert.True(oForm.cmdCancel.Enabled)
+            Assert.Equal(1, m_nMessages)
+         End Sub)
+   End Sub
+
+End Class
