@@ -48,4 +48,87 @@ Public Class frmStatesTests
          End Sub)
    End Sub
 
+   <Fact>
+   Public Sub EditionCheckOnOpening()
+      ' A paid edition opens with every input enabled and no message, even in demo mode.
+      RunDialog(EAppEdition.eProfessional, ELicenseMode.eDemoMode, _
+         Sub(oForm)
+            Assert.True(oForm.txtKeywords.Enabled And oForm.chklstStates.Enabled And oForm.cmdAdd.Enabled _
+               And oForm.cmdSelectAll.Enabled And oForm.cmdUnselectAll.Enabled)
+            Assert.Equal(0, m_nMessages)
+         End Sub)
+      ' Basic edition outside demo mode gets the other message.
+      RunDialog(EAppEdition.eBasic, ELicenseMode.eRegisteredMode, _
+         Sub(oForm) Assert.Equal(1, m_nMessages))
+   End Sub
+
+   <Fact>
+   Public Sub DoneStoresTrimmedKeywordsAndHides()
+      RunDialog(EAppEdition.eProfessional, ELicenseMode.eDemoMode, _
+         Sub(oForm)
+            oForm.txtKeywords.Text = "  pizza delivery  "
+            oForm.chklstStates.SetItemChecked(0, True)
+            oForm.chklstStates.SetItemChecked(4, True)
+            oForm.cmdAdd.PerformClick()
+            Assert.Equal("pizza delivery", oForm.m_szKeywords)
+            Assert.False(oForm.Visible)
+            Assert.Equal({"Alabama", "California"}, oForm.chklstStates.CheckedItems.Cast(Of String)())
+         End Sub)
+   End Sub
+
+   <Fact>
+   Public Sub DoneKeepsTheDialogOpenWhenARuleFails()
+      RunDialog(EAppEdition.eProfessional, ELicenseMode.eDemoMode, _
+         Sub(oForm)
+            Dim ClickDoneAndStayOpen As Action = _
+               Sub()
+                  oForm.cmdAdd.PerformClick()
+                  Assert.True(oForm.Visible)
+                  Assert.Equal(String.Empty, oForm.m_szKeywords)
+               End Sub
+            ' Blank keywords.
+            oForm.chklstStates.SetItemChecked(0, True)
+            oForm.txtKeywords.Text = "   "
+            ClickDoneAndStayOpen()
+            ' No state checked.
+            oForm.chklstStates.SetItemChecked(0, False)
+            oForm.txtKeywords.Text = "pizza"
+            ClickDoneAndStayOpen()
+            ' An '&' in the keywords raises a message.
+            oForm.chklstStates.SetItemChecked(0, True)
+            oForm.txtKeywords.Text = "pizza & pasta"
+            ClickDoneAndStayOpen()
+            Assert.Equal(1, m_nMessages)
+            ' Basic edition.
+            oForm.txtKeywords.Text = "pizza"
+            m_oLicense.m_eAppEdition = EAppEdition.eBasic
+            ClickDoneAndStayOpen()
+         End Sub)
+   End Sub
+
+   <Fact>
+   Public Sub CancelClearsKeywordsAndHides()
+      RunDialog(EAppEdition.eProfessional, ELicenseMode.eDemoMode, _
+         Sub(oForm)
+            oForm.txtKeywords.Text = "pizza"
+            oForm.chklstStates.SetItemChecked(0, True)
+            oForm.cmdAdd.PerformClick()
+            oForm.Show()
+            oForm.cmdCancel.PerformClick()
+            Assert.Equal(String.Empty, oForm.m_szKeywords)
+            Assert.False(oForm.Visible)
+         End Sub)
+   End Sub
+
+   <Fact>
+   Public Sub SelectThenUnselectChecksAllThenNone()
+      RunDialog(EAppEdition.eProfessional, ELicenseMode.eDemoMode, _
+         Sub(oForm)
+            oForm.cmdSelectAll.PerformClick()
+            Assert.Equal(50, oForm.chklstStates.CheckedItems.Count)
+            oForm.cmdUnselectAll.PerformClick()
+            Assert.Equal(0, oForm.chklstStates.CheckedItems.Count)
+         End Sub)
+   End Sub
+
 End Class
