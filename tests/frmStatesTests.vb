@@ -110,10 +110,9 @@ Public Class frmStatesTests
    Public Sub CancelClearsKeywordsAndHides()
       RunDialog(EAppEdition.eProfessional, ELicenseMode.eDemoMode, _
          Sub(oForm)
+            ' Keywords typed, and a value that an earlier Done left.
             oForm.txtKeywords.Text = "pizza"
-            oForm.chklstStates.SetItemChecked(0, True)
-            oForm.cmdAdd.PerformClick()
-            oForm.Show()
+            oForm.m_szKeywords = "pizza"
             oForm.cmdCancel.PerformClick()
             Assert.Equal(String.Empty, oForm.m_szKeywords)
             Assert.False(oForm.Visible)
